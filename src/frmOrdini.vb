@@ -1,0 +1,48 @@
+Public Class frmOrdini
+    Public Loading As Boolean
+
+    Private Sub Aggiorna()
+        If Loading = True Then Exit Sub
+        Dim sTxt As String
+        Dim sTmp As String
+        sTmp = Globale.SitoWeb & "p_ordini.asp?IdCliente=" & Globale.IdCliente & "&IdAgente=" & Globale.IdAgente & "&ConUserName=" & Globale.User
+        sTmp &= "&DataDal=" & pkDataDal.Value
+        sTmp &= "&DataAl=" & pkDataAl.Value
+        ' Tag holds the chosen customer's id; while empty, OrdCliente is left out.
+        If CStr(txtCliente.Tag) <> "" Then sTmp = sTmp & "&OrdCliente=" & txtCliente.Tag
+        ' Agent id "0" or empty adds AzzeraAgenti=true.
+        If Globale.IdAgente = "0" Or Globale.IdAgente = "" Then
+            sTxt = "&AzzeraAgenti=true"
+        Else
+            sTxt = ""
+        End If
+        sTmp &= sTxt
+        Web.Navigate(New Uri(sTmp))
+    End Sub
+
+    Private Sub btnCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCliente.Click
+        Dim frm As New frmSelCliente
+        frm.ShowDialog()
+        ' IdSelezione 0 means nothing was picked, so the previous customer stays, but the list
+        ' still refreshes.
+        If Globale.IdSelezione <> 0 Then
+            txtCliente.Tag = Globale.IdSelezione
+            txtCliente.Text = Globale.strSelezione
+        End If
+        Aggiorna()
+    End Sub
+
+    Private Sub frmOrdini_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Loading keeps Aggiorna from navigating until both dates are set; one refresh follows.
+        Loading = True
+        lblNome.Text = Globale.NomeCliente
+        pkDataDal.Value = Now
+        pkDataAl.Value = Now
+        Loading = False
+        Aggiorna()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Aggiorna()
+    End Sub
+End Class

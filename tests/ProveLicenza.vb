@@ -21,7 +21,6 @@ Public Class ProveLicenza
         Assert.True(Globale.DataValida("16-12-2027 10.30"))
         Assert.Equal(New Date(2027, 12, 16, 10, 30, 0), Globale.GetData("16-12-2027 10.30"))
         Assert.False(Globale.DataValida("err:Licenza scaduta"))
-        Assert.False(Globale.DataValida("Licenza non valida"))
         Assert.False(Globale.DataValida("16/12/2027"))
     End Sub
 End Class

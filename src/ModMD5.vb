@@ -1,10 +1,8 @@
-Imports System.Security.Cryptography
-
 ''' <summary>
 ''' Impronta MD5 di un testo, in esadecimale minuscolo (Globale.GetSeriale).
 ''' </summary>
 Module ModMD5
-    Private Hasher As MD5
+    Private Hasher As System.Security.Cryptography.MD5
 
     Public Sub InitMD5()
         If Hasher Is Nothing Then Hasher = System.Security.Cryptography.MD5.Create()

@@ -1,5 +1,5 @@
 Public Class ProveClienti
-    ' Cerca nel dialogo dei clienti e ne annota l'elenco; sceglie poi la voce Scelta (se c'e').
+    ' Cerca nel dialogo dei clienti e ne annota l'elenco trovato in Elenchi.
     Private Elenchi As New List(Of String)
     Private Sub Cerca(ByVal f As frmSelCliente, ByVal Codice As String, ByVal Nome As String)
         f.txtCodice.Text = Codice

@@ -116,10 +116,11 @@ Public Class frmCatalogo
 
     Private Sub frmCatalogo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblNome.Text = NomeCliente
-        ' Each of these assignments raises its SelectedIndexChanged event, which also calls
-        ' Aggiorna before the final call below.
+        ' Each of these assignments raises its SelectedIndexChanged event; while Loading is set
+        ' (frmMain sets it around Show) their Aggiorna returns at once, and the final call loads the page.
         cbVisualizza.SelectedIndex = 0
         cbCerca.SelectedIndex = 0
+        Loading = False
         Aggiorna()
     End Sub
 

@@ -28,6 +28,7 @@ Public Class frmOrdini
         If Globale.IdSelezione <> 0 Then
             txtCliente.Tag = Globale.IdSelezione
             txtCliente.Text = Globale.strSelezione
+            Globale.IdSelezione = 0
         End If
         Aggiorna()
     End Sub

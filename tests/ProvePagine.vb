@@ -53,7 +53,7 @@ Public Class ProvePagine
 
     <Fact>
     Public Sub GliOrdiniPrendonoIlClienteScelto()
-        Pannello()
+        Dim Pannello = Banco.Pannello()
         Dim Ordini As New frmOrdini()
         Ordini.Show()
         Intanto(Of frmSelCliente)(Sub(f)
@@ -65,6 +65,12 @@ Public Class ProvePagine
 
         Assert.Equal("Rossi Mario", Ordini.txtCliente.Text)
         Assert.Equal(1L, Ordini.txtCliente.Tag)
+
+        ' La scelta fatta negli ordini non diventa il cliente del pannello.
+        Intanto(Of frmSelCliente)(Sub(f) f.Close())
+        Clicca(Pannello.btnCliente)
+        Assert.Equal("0", Globale.IdCliente)
+        Assert.Equal("", Pannello.txtCliente.Text)
     End Sub
 
     <Fact>

@@ -15,7 +15,10 @@ Module Banco
             Libera.Stop()
             Server = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ServerFinto.exe") & """ " & Porta) With {.UseShellExecute = False, .RedirectStandardOutput = True})
             Server.StandardOutput.ReadLine()
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Server.Kill()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                 ChiudiForm()
+                                                                 Server.Kill()
+                                                             End Sub
             WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Porta)
         End If
         Globale.IdAgente = "7"
@@ -30,9 +33,7 @@ Module Banco
         Messaggi.Clear()
         Orologi.ForEach(Sub(o) o.Dispose())
         Orologi.Clear()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
+        ChiudiForm()
         Symeza.Net_Mobile.My.MyProject.Forms.frmMain = Nothing
         Return Symeza.Net_Mobile.My.MyProject.Forms.frmMain
     End Function
@@ -64,9 +65,21 @@ Module Banco
                                           If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                                               Messaggi.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                               f.Close()
+                                              Chiusi.Add(f)
                                           End If
                                       Next
                                   End Sub
+    End Sub
+
+    ' Libera i messaggi chiusi e i form aperti, anche dopo l'ultima prova. Un messaggio aperto da un
+    ' dialogo ne e' posseduto: lasciato al finalizzatore, quando il dominio si scarica rifa' il
+    ' layout del dialogo coi font magari gia' finalizzati, e lo scarico non finisce.
+    Private Chiusi As New List(Of Form)
+    Private Sub ChiudiForm()
+        For Each f As Form In Chiusi.Concat(Application.OpenForms.Cast(Of Form)).ToList()
+            f.Dispose()
+        Next
+        Chiusi.Clear()
     End Sub
 
     ' Gli orologi di una prova si fermano all'inizio della prova successiva.

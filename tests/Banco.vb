@@ -44,7 +44,10 @@ Module Banco
     End Sub
 
     ' Per ognuno dei primi Volte form di tipo T che si aprono, esegue l'azione su di esso (fuori
-    ' dal Tick, che non riparte finche' l'azione tiene aperto un altro dialogo).
+    ' dal Tick, che non riparte finche' l'azione tiene aperto un altro dialogo). Un form e' visibile
+    ' gia' durante il suo Load, che puo' aprire un messaggio: finche' un messaggio e' aperto l'azione
+    ' non gira (Mono perderebbe il Close del dialogo), il form torna tra i non visti e l'orologio
+    ' riparte.
     Public Sub Intanto(Of T As Form)(ByVal Azione As Action(Of T), Optional ByVal Volte As Integer = 1)
         Dim Visti As New List(Of T)
         Dim Orologio = NuovoOrologio()
@@ -52,8 +55,15 @@ Module Banco
                                       Dim f = Application.OpenForms.OfType(Of T).LastOrDefault(Function(x) x.Visible)
                                       If f Is Nothing OrElse Visti.Contains(f) Then Exit Sub
                                       Visti.Add(f)
-                                      If Visti.Count = Volte Then Orologio.Dispose()
-                                      f.BeginInvoke(Sub() Azione(f))
+                                      If Visti.Count = Volte Then Orologio.Stop()
+                                      f.BeginInvoke(Sub()
+                                                        If Application.OpenForms.Cast(Of Form).Any(Function(m) m.GetType().Name = "MessageBoxForm" AndAlso m.Visible) Then
+                                                            Visti.Remove(f)
+                                                            Orologio.Start()
+                                                        Else
+                                                            Azione(f)
+                                                        End If
+                                                    End Sub)
                                   End Sub
     End Sub
 

@@ -57,7 +57,7 @@ Module Banco
                                       Visti.Add(f)
                                       If Visti.Count = Volte Then Orologio.Stop()
                                       f.BeginInvoke(Sub()
-                                                        If Application.OpenForms.Cast(Of Form).Any(Function(m) m.GetType().Name = "MessageBoxForm" AndAlso m.Visible) Then
+                                                        If Application.OpenForms.Cast(Of Form).Any(AddressOf Messaggio) Then
                                                             Visti.Remove(f)
                                                             Orologio.Start()
                                                         Else
@@ -72,7 +72,7 @@ Module Banco
         Dim Orologio = NuovoOrologio()
         AddHandler Orologio.Tick, Sub()
                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                          If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                          If Messaggio(f) Then
                                               Messaggi.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                               f.Close()
                                               Chiusi.Add(f)
@@ -80,6 +80,11 @@ Module Banco
                                       Next
                                   End Sub
     End Sub
+
+    ' Vero per una finestra di messaggio aperta.
+    Private Function Messaggio(ByVal f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm" AndAlso f.Visible
+    End Function
 
     ' Libera i messaggi chiusi e i form aperti, anche dopo l'ultima prova. Un messaggio aperto da un
     ' dialogo ne e' posseduto: lasciato al finalizzatore, quando il dominio si scarica rifa' il

@@ -74,7 +74,7 @@ Module Globale
             postreqstream.Write(byteData, 0, byteData.Length)
             postreqstream.Close()
         Catch ex As Exception
-            Return ""
+            Return "err:" & ex.Message
         End Try
 
         'go and get the response
@@ -82,7 +82,7 @@ Module Globale
         Try
             resp = postReq.GetResponse()
         Catch exc3 As WebException
-            Return exc3.Message
+            Return "err:" & exc3.Message
         End Try
         respStreamReader = New System.IO.StreamReader(resp.GetResponseStream())
 
@@ -111,6 +111,7 @@ Module Globale
         strSito = Mid(Sito_http, 8)
         URL = "http://www.valtedex.it/servizio/palm_getCartellaDati.asp?pcpass=" + pcpass + "&sito=" + strSito
         GetServizio_CartellaDati = GetUrl2(URL)
+        Cursor.Current = Cursors.Default
     End Function
 
     Public Function GetServizio_CartellaRoot() As String
@@ -119,6 +120,7 @@ Module Globale
         strSito = Mid(Sito_http, 8)
         URL = "http://www.valtedex.it/servizio/palm_getCartellaRoot.asp?pcpass=" + pcpass + "&sito=" + strSito
         GetServizio_CartellaRoot = GetUrl2(URL)
+        Cursor.Current = Cursors.Default
     End Function
 
     Public Sub Servizio_Login()
@@ -158,20 +160,20 @@ Module Globale
         Cursor.Current = Cursors.WaitCursor
         URL = SitoWeb + "p_AggUtente.asp?IdCliente=" + Cliente + "&IdAgente=" + IdAgente
 
-        URL = URL + "&DescCliente=" + DescCliente + _
-                    "&Indirizzo=" + Indirizzo + _
-                    "&Cap=" + Cap + _
-                    "&Citta=" + Citta + _
-                    "&Provincia=" + Provincia + _
-                    "&Telefono=" & Telefono & _
-                    "&Fax=" & Fax & _
-                    "&Mail=" & Mail & _
-                    "&Web=" & Web & _
-                    "&Username=" & Username & _
-                    "&Password=" & Password & _
-                    "&PartitaIva=" & PartitaIva & _
-                    "&CodiceFiscale=" & CodiceFiscale & _
-                    "&ConUserName=" & User
+        URL = URL + "&DescCliente=" + Uri.EscapeDataString(DescCliente) + _
+                    "&Indirizzo=" + Uri.EscapeDataString(Indirizzo) + _
+                    "&Cap=" + Uri.EscapeDataString(Cap) + _
+                    "&Citta=" + Uri.EscapeDataString(Citta) + _
+                    "&Provincia=" + Uri.EscapeDataString(Provincia) + _
+                    "&Telefono=" & Uri.EscapeDataString(Telefono) & _
+                    "&Fax=" & Uri.EscapeDataString(Fax) & _
+                    "&Mail=" & Uri.EscapeDataString(Mail) & _
+                    "&Web=" & Uri.EscapeDataString(Web) & _
+                    "&Username=" & Uri.EscapeDataString(Username) & _
+                    "&Password=" & Uri.EscapeDataString(Password) & _
+                    "&PartitaIva=" & Uri.EscapeDataString(PartitaIva) & _
+                    "&CodiceFiscale=" & Uri.EscapeDataString(CodiceFiscale) & _
+                    "&ConUserName=" & Uri.EscapeDataString(User)
 
         strDati = GetUrl2(URL)
         Cursor.Current = Cursors.Default
@@ -265,16 +267,16 @@ Module Globale
             If UBound(BufData) < 2 Then BufData = Split(Buf(0), "\")
             If UBound(BufData) < 2 Then BufData = Split(Buf(0), "-")
             If UBound(BufData) < 2 Then
-                Return ""
+                Return Date.MinValue
             End If
 
 
             If BufData(0) > 31 Then
-                Return ""
+                Return Date.MinValue
             End If
 
             If BufData(1) > 12 Then
-                Return ""
+                Return Date.MinValue
             End If
 
             Giorno = BufData(0)
@@ -299,7 +301,7 @@ Module Globale
 
             Return myDate
         Else
-            Return "0.00.00"
+            Return Date.MinValue
         End If
     End Function
 
@@ -321,6 +323,7 @@ Module Globale
         If VersioneFromWeb = "" Then Return False
 
         Buf = Split(VersioneFromWeb, vbCr)
+        If UBound(Buf) < 1 Then Return False
         Dim VersioneWEB As Integer
         VersioneWEB = Buf(0).ToString
         LinkExe = Buf(1)

@@ -64,11 +64,11 @@ Public Class frmCatalogo
         Directory = Directory & "&visfoto=" & IIf(VisualizzaFoto = True, "True", "")
         Directory = Directory & "&IdCliente=" & Globale.IdCliente
         Directory = Directory & "&IdAgente=" & Globale.IdAgente
-        Directory = Directory & "&ConUserName=" & Globale.User
+        Directory = Directory & "&ConUserName=" & Uri.EscapeDataString(Globale.User)
         Directory = Directory & "&gruppo=" & Gruppo
         Directory = Directory & "&RicercaAvanzata=" & IIf(RicercaAvanzata = True, "True", "")
         ' Example: Codice interno with text "A1" ends in "&RicercaAvanzata=True&Codice=A1".
-        Directory = Directory & "&" & FieldName1 & "=" & txtCerca.Text
+        Directory = Directory & "&" & FieldName1 & "=" & Uri.EscapeDataString(txtCerca.Text)
         If Globale.IdAgente = "0" Or Globale.IdAgente = "" Then
             FieldAzzeraAgenti = "&AzzeraAgenti=true"
         Else

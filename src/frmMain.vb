@@ -33,11 +33,12 @@ Public Class frmMain
                 End If
                 fWeb.SitoWeb = Globale.SitoWeb & "p_Carrello.asp?IdCliente=" & _
                                 Globale.IdCliente & "&IdAgente=" & _
-                                Globale.IdAgente & "&ConUserName=" & Globale.User & _
+                                Globale.IdAgente & "&ConUserName=" & Uri.EscapeDataString(Globale.User) & _
                                 Par2
                 fWeb.Show()
             Catch ex As ObjectDisposedException
                 fWeb.Dispose()
+                fWeb = New frmWeb()
                 Continue Do
             End Try
             Exit Do

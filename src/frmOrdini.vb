@@ -5,7 +5,7 @@ Public Class frmOrdini
         If Loading = True Then Exit Sub
         Dim sTxt As String
         Dim sTmp As String
-        sTmp = Globale.SitoWeb & "p_ordini.asp?IdCliente=" & Globale.IdCliente & "&IdAgente=" & Globale.IdAgente & "&ConUserName=" & Globale.User
+        sTmp = Globale.SitoWeb & "p_ordini.asp?IdCliente=" & Globale.IdCliente & "&IdAgente=" & Globale.IdAgente & "&ConUserName=" & Uri.EscapeDataString(Globale.User)
         sTmp &= "&DataDal=" & pkDataDal.Value
         sTmp &= "&DataAl=" & pkDataAl.Value
         ' Tag holds the chosen customer's id; while empty, OrdCliente is left out.

@@ -62,6 +62,7 @@ Partial Public Class frmSelCategoria
         ' Each level opens the next modally and closes when it returns, so the chain unwinds to
         ' the caller.
         f.ShowDialog()
+        f.Dispose()
         Me.Close()
     End Sub
 End Class

@@ -38,6 +38,17 @@ Module Banco
         Return Symeza.Net_Mobile.My.MyProject.Forms.frmMain
     End Function
 
+    ' Esegue l'azione col server irraggiungibile: il proxy punta a una porta chiusa.
+    Public Sub SenzaServer(ByVal Azione As Action)
+        Dim Proxy = WebRequest.DefaultWebProxy
+        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", 1)
+        Try
+            Azione()
+        Finally
+            WebRequest.DefaultWebProxy = Proxy
+        End Try
+    End Sub
+
     ' Fa clic come l'utente, anche su un controllo di un form non ancora mostrato.
     Public Sub Clicca(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})

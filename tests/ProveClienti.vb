@@ -79,12 +79,14 @@ Public Class ProveClienti
         Assert.Equal("Neri Spa", Scheda.txtDescCliente.Text)
         Assert.Equal("Genova", Scheda.txtCitta.Text)
         Assert.Equal("11223344556", Scheda.txtPartitaIva.Text)
-        Scheda.txtTelefono.Text = "010 999999"
+        Scheda.txtDescCliente.Text = "Neri & Figli Spa"
+        Scheda.txtTelefono.Text = "+39 010 999999"
 
         Clicca(Scheda.chkInvia)
         Assert.Equal("21", Globale.IdCliente)
-        Assert.Contains("Telefono=010 999999" & vbCr, Globale.GetServizio_DatiUtente("21"))
-        Assert.Equal("Neri Spa (16100 Genova GE)", Pannello.txtCliente.Text)
+        Assert.StartsWith("DescCliente=Neri & Figli Spa" & vbCr, Globale.GetServizio_DatiUtente("21"))
+        Assert.Contains("Telefono=+39 010 999999" & vbCr, Globale.GetServizio_DatiUtente("21"))
+        Assert.Equal("Neri & Figli Spa (16100 Genova GE)", Pannello.txtCliente.Text)
     End Sub
 
     <Fact>
@@ -98,7 +100,14 @@ Public Class ProveClienti
 
         Assert.Equal({"Inserire la denominazione"}, Messaggi)
         Assert.False(Scheda.IsDisposed)
+
+        ' Un server irraggiungibile o una pagina in errore sono un rifiuto, non un id.
+        Scheda.txtDescCliente.Text = "Gialli Ugo"
+        SenzaServer(Sub() Clicca(Scheda.chkInvia))
+        Assert.Equal(2, Messaggi.Count)
+        Assert.False(Scheda.IsDisposed)
         Assert.Equal("", Globale.IdCliente)
         Assert.Equal("", Pannello.txtCliente.Text)
+        Assert.StartsWith("err:", Globale.GetUrl2(SitoProva & "p_nessuna.asp"))
     End Sub
 End Class

@@ -22,5 +22,9 @@ Public Class ProveLicenza
         Assert.Equal(New Date(2027, 12, 16, 10, 30, 0), Globale.GetData("16-12-2027 10.30"))
         Assert.False(Globale.DataValida("err:Licenza scaduta"))
         Assert.False(Globale.DataValida("16/12/2027"))
+        ' Una data che non si legge da' la data zero.
+        For Each Sbagliata In {"16.12.2027 10.30", "32/12/2027 10.30", "16/13/2027 10.30", "16/12/2027"}
+            Assert.Equal(Date.MinValue, Globale.GetData(Sbagliata))
+        Next
     End Sub
 End Class

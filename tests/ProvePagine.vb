@@ -37,6 +37,7 @@ Public Class ProvePagine
         Dim Pannello = Banco.Pannello()
         Globale.IdCliente = "2"
         Globale.NomeCliente = "Bianchi Srl"
+        Globale.User = "mario+ordini@example.com"
         Clicca(Pannello.picCatalogo)
         Clicca(Pannello.picCarrello)
         Clicca(Pannello.picOrdini)
@@ -46,7 +47,7 @@ Public Class ProvePagine
         Dim Carrello = Application.OpenForms.OfType(Of frmWeb).Single()
         Assert.Equal("Bianchi Srl", Carrello.lblNome.Text)
         Assert.Equal("Carrello", Carrello.Text)
-        Assert.Equal(SitoProva & "p_Carrello.asp?IdCliente=2&IdAgente=7&ConUserName=mario", Carrello.SitoWeb)
+        Assert.Equal(SitoProva & "p_Carrello.asp?IdCliente=2&IdAgente=7&ConUserName=mario%2Bordini%40example.com", Carrello.SitoWeb)
         Clicca(Carrello.btnChiudi)
         Assert.True(Carrello.IsDisposed)
     End Sub
@@ -80,10 +81,12 @@ Public Class ProvePagine
         Clicca(Pannello.picAggiornamenti)
         Globale.SetImpostazione("Versione", "0")
         Clicca(Pannello.picAggiornamenti)
+        SenzaServer(Sub() Clicca(Pannello.picAggiornamenti))
 
-        Assert.Equal(2, Messaggi.Count)
+        Assert.Equal(3, Messaggi.Count)
         Assert.Equal("Nessun aggiornamento rilevato!", Messaggi(0))
         Assert.Contains(" al link http://www.vendor.example/download/SymezaNetMobile.exe ", Messaggi(1))
+        Assert.Equal("Nessun aggiornamento rilevato!", Messaggi(2))
     End Sub
 
     <Fact>

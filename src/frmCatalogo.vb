@@ -99,7 +99,7 @@ Public Class frmCatalogo
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCat.Click
+    Private Sub btnCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCat.Click
 
         frmSelCategoria.ShowDialog()
 

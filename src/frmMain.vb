@@ -6,7 +6,7 @@ Imports System.Windows.Forms
 ''' </summary>
 Public Class frmMain
 
-    Private Sub picCreazioneInventario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCatalogo.Click
+    Private Sub picCatalogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCatalogo.Click
         Dim fCrea As New frmCatalogo()
         Cursor.Current = Cursors.WaitCursor
         ' Loading is True only while Show runs, which raises the form's Load event on first
@@ -17,7 +17,7 @@ Public Class frmMain
         Cursor.Current = Cursors.Default
     End Sub
 
-    Private Sub picRegistrazioneOrdini_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCarrello.Click
+    Private Sub picCarrello_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCarrello.Click
         Dim fWeb As New frmWeb()
         Dim Par2 As String
         Cursor.Current = Cursors.WaitCursor
@@ -134,7 +134,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub PictureBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picNuovoCliente.Click
+    Private Sub picNuovoCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picNuovoCliente.Click
         Dim registrati As New frmRegistrati()
         Cursor.Current = Cursors.WaitCursor
         registrati.Nuovo = True

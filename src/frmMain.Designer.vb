@@ -21,8 +21,8 @@ Partial Class frmMain
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         Me.mainMenu1 = New System.Windows.Forms.MainMenu()
-        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.picLogo = New System.Windows.Forms.PictureBox()
+        Me.lblCliente = New System.Windows.Forms.Label()
         Me.IL = New System.Windows.Forms.ImageList()
         Me.picCarrello = New System.Windows.Forms.PictureBox()
         Me.picCatalogo = New System.Windows.Forms.PictureBox()
@@ -42,24 +42,24 @@ Partial Class frmMain
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.lblVersione = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnLicenza = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'PictureBox1
+        'picLogo
         '
-        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
-        Me.PictureBox1.Location = New System.Drawing.Point(0, 0)
-        Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(240, 70)
+        Me.picLogo.Image = CType(resources.GetObject("picLogo.Image"), System.Drawing.Image)
+        Me.picLogo.Location = New System.Drawing.Point(0, 0)
+        Me.picLogo.Name = "picLogo"
+        Me.picLogo.Size = New System.Drawing.Size(240, 70)
         '
-        'Label1
+        'lblCliente
         '
-        Me.Label1.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold)
-        Me.Label1.Location = New System.Drawing.Point(2, 119)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(57, 15)
-        Me.Label1.Text = "Cliente"
-        Me.Label1.Visible = False
+        Me.lblCliente.Font = New System.Drawing.Font("Tahoma", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.lblCliente.Location = New System.Drawing.Point(2, 119)
+        Me.lblCliente.Name = "lblCliente"
+        Me.lblCliente.Size = New System.Drawing.Size(57, 15)
+        Me.lblCliente.Text = "Cliente"
+        Me.lblCliente.Visible = False
         '
         'IL
         '
@@ -214,20 +214,20 @@ Partial Class frmMain
         Me.lblVersione.Size = New System.Drawing.Size(69, 15)
         Me.lblVersione.Text = "0"
         '
-        'Button1
+        'btnLicenza
         '
-        Me.Button1.Location = New System.Drawing.Point(159, 71)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(81, 20)
-        Me.Button1.TabIndex = 33
-        Me.Button1.Text = "Licenza"
+        Me.btnLicenza.Location = New System.Drawing.Point(159, 71)
+        Me.btnLicenza.Name = "btnLicenza"
+        Me.btnLicenza.Size = New System.Drawing.Size(81, 20)
+        Me.btnLicenza.TabIndex = 33
+        Me.btnLicenza.Text = "Licenza"
         '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.ClientSize = New System.Drawing.Size(241, 285)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnLicenza)
         Me.Controls.Add(Me.lblVersione)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
@@ -246,8 +246,8 @@ Partial Class frmMain
         Me.Controls.Add(Me.picOrdini)
         Me.Controls.Add(Me.picCatalogo)
         Me.Controls.Add(Me.picCarrello)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.lblCliente)
+        Me.Controls.Add(Me.picLogo)
         Me.Menu = Me.mainMenu1
         Me.MinimizeBox = False
         Me.Name = "frmMain"
@@ -257,8 +257,8 @@ Partial Class frmMain
     End Sub
 
     Private mainMenu1 As System.Windows.Forms.MainMenu
-    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents picLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents lblCliente As System.Windows.Forms.Label
     Friend WithEvents IL As System.Windows.Forms.ImageList
     Friend WithEvents picCarrello As System.Windows.Forms.PictureBox
     Friend WithEvents picCatalogo As System.Windows.Forms.PictureBox
@@ -278,5 +278,5 @@ Partial Class frmMain
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents lblVersione As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnLicenza As System.Windows.Forms.Button
 End Class

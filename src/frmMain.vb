@@ -72,7 +72,7 @@ Public Class frmMain
             picCarrello.Visible = True
             picNuovoCliente.Visible = True
             btnCliente.Visible = True
-            Label1.Visible = True
+            lblCliente.Visible = True
             txtCliente.Visible = True
             picOrdini.Visible = True
         Else
@@ -83,7 +83,7 @@ Public Class frmMain
             picCarrello.Visible = False
             picNuovoCliente.Visible = False
             btnCliente.Visible = False
-            Label1.Visible = False
+            lblCliente.Visible = False
             txtCliente.Visible = False
             picOrdini.Visible = False
         End If
@@ -164,11 +164,11 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+    Private Sub picLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLogo.Click
         System.Diagnostics.Process.Start("http://www.vendor.example/SymezaNetMobile.asp", "")
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnLicenza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLicenza.Click
         Dim LIC As New frmLicenza()
         Cursor.Current = Cursors.WaitCursor
         LIC.Show()

@@ -31,7 +31,7 @@ Partial Class frmOrdini
         Me.txtCliente = New System.Windows.Forms.TextBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.btnCliente = New System.Windows.Forms.Button
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnAggiorna = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'lblNome
@@ -109,13 +109,13 @@ Partial Class frmOrdini
         Me.btnCliente.TabIndex = 20
         Me.btnCliente.Text = "..."
         '
-        'Button1
+        'btnAggiorna
         '
-        Me.Button1.Location = New System.Drawing.Point(220, 18)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(20, 22)
-        Me.Button1.TabIndex = 27
-        Me.Button1.Text = ">"
+        Me.btnAggiorna.Location = New System.Drawing.Point(220, 18)
+        Me.btnAggiorna.Name = "btnAggiorna"
+        Me.btnAggiorna.Size = New System.Drawing.Size(20, 22)
+        Me.btnAggiorna.TabIndex = 27
+        Me.btnAggiorna.Text = ">"
         '
         'frmOrdini
         '
@@ -123,7 +123,7 @@ Partial Class frmOrdini
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(240, 268)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnAggiorna)
         Me.Controls.Add(Me.btnCliente)
         Me.Controls.Add(Me.txtCliente)
         Me.Controls.Add(Me.Label4)
@@ -151,5 +151,5 @@ Partial Class frmOrdini
     Friend WithEvents txtCliente As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents btnCliente As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnAggiorna As System.Windows.Forms.Button
 End Class

@@ -43,7 +43,7 @@ Public Class frmOrdini
         Aggiorna()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnAggiorna_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAggiorna.Click
         Aggiorna()
     End Sub
 End Class

@@ -20,7 +20,7 @@ Partial Class frmRegistrati
     Private Sub InitializeComponent()
         Me.mainMenu1 = New System.Windows.Forms.MainMenu
         Me.Panel1 = New System.Windows.Forms.Panel
-        Me.chkInvia = New System.Windows.Forms.Button
+        Me.btnInvia = New System.Windows.Forms.Button
         Me.chkAccetto = New System.Windows.Forms.CheckBox
         Me.txtPrivacy = New System.Windows.Forms.TextBox
         Me.Label13 = New System.Windows.Forms.Label
@@ -56,7 +56,7 @@ Partial Class frmRegistrati
         'Panel1
         '
         Me.Panel1.AutoScroll = True
-        Me.Panel1.Controls.Add(Me.chkInvia)
+        Me.Panel1.Controls.Add(Me.btnInvia)
         Me.Panel1.Controls.Add(Me.chkAccetto)
         Me.Panel1.Controls.Add(Me.txtPrivacy)
         Me.Panel1.Controls.Add(Me.Label13)
@@ -91,13 +91,13 @@ Partial Class frmRegistrati
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(240, 268)
         '
-        'chkInvia
+        'btnInvia
         '
-        Me.chkInvia.Location = New System.Drawing.Point(52, 552)
-        Me.chkInvia.Name = "chkInvia"
-        Me.chkInvia.Size = New System.Drawing.Size(123, 20)
-        Me.chkInvia.TabIndex = 45
-        Me.chkInvia.Text = "Registra dati"
+        Me.btnInvia.Location = New System.Drawing.Point(52, 552)
+        Me.btnInvia.Name = "btnInvia"
+        Me.btnInvia.Size = New System.Drawing.Size(123, 20)
+        Me.btnInvia.TabIndex = 45
+        Me.btnInvia.Text = "Registra dati"
         '
         'chkAccetto
         '
@@ -367,5 +367,5 @@ Partial Class frmRegistrati
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents txtWeb As System.Windows.Forms.TextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents chkInvia As System.Windows.Forms.Button
+    Friend WithEvents btnInvia As System.Windows.Forms.Button
 End Class

@@ -76,7 +76,7 @@ Public Class frmRegistrati
         End If
     End Sub
 
-    Private Sub chkInvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkInvia.Click
+    Private Sub btnInvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInvia.Click
 
         ' Nothing is sent without consent. On error the form stays open with its data.
         If chkAccetto.Checked = False Then

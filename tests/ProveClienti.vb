@@ -58,12 +58,12 @@ Public Class ProveClienti
         Scheda.txtCitta.Text = "Roma"
         Scheda.txtProvincia.Text = "RM"
 
-        Clicca(Scheda.chkInvia)
+        Clicca(Scheda.btnInvia)
         Assert.Equal({"Accettare le condizioni sulla privacy!"}, Messaggi)
         Assert.Equal("", Globale.GetUrl2(SitoProva & "p_get_clienti.asp?DescCliente=Gialli&IdAgente=7"))
 
         Scheda.chkAccetto.Checked = True
-        Clicca(Scheda.chkInvia)
+        Clicca(Scheda.btnInvia)
         Assert.True(Scheda.IsDisposed)
         Assert.Equal("Gialli Ugo (00100 Roma RM)", Pannello.txtCliente.Text)
         Assert.Equal(Globale.IdCliente & "|||Gialli Ugo", Globale.GetUrl2(SitoProva & "p_get_clienti.asp?DescCliente=Gialli&IdAgente=7"))
@@ -82,7 +82,7 @@ Public Class ProveClienti
         Scheda.txtDescCliente.Text = "Neri & Figli Spa"
         Scheda.txtTelefono.Text = "+39 010 999999"
 
-        Clicca(Scheda.chkInvia)
+        Clicca(Scheda.btnInvia)
         Assert.Equal("21", Globale.IdCliente)
         Assert.StartsWith("DescCliente=Neri & Figli Spa" & vbCr, Globale.GetServizio_DatiUtente("21"))
         Assert.Contains("Telefono=+39 010 999999" & vbCr, Globale.GetServizio_DatiUtente("21"))
@@ -96,14 +96,14 @@ Public Class ProveClienti
         Dim Scheda As New frmRegistrati With {.Nuovo = True}
         Scheda.Show()
         Scheda.chkAccetto.Checked = True
-        Clicca(Scheda.chkInvia)
+        Clicca(Scheda.btnInvia)
 
         Assert.Equal({"Inserire la denominazione"}, Messaggi)
         Assert.False(Scheda.IsDisposed)
 
         ' Un server irraggiungibile o una pagina in errore sono un rifiuto, non un id.
         Scheda.txtDescCliente.Text = "Gialli Ugo"
-        SenzaServer(Sub() Clicca(Scheda.chkInvia))
+        SenzaServer(Sub() Clicca(Scheda.btnInvia))
         Assert.Equal(2, Messaggi.Count)
         Assert.False(Scheda.IsDisposed)
         Assert.Equal("", Globale.IdCliente)

@@ -16,9 +16,9 @@ Public Class frmCatalogo
         End If
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Dim x As Uri
-        Dim Directory As String
-        Dim FieldName As String
-        Dim FieldName1 As String
+        Dim strUrl As String
+        Dim FieldCodice As String
+        Dim FieldCerca As String
         Dim VisualizzaFoto As Boolean
         Dim FieldAzzeraAgenti As String
         Dim RicercaAvanzata As Boolean
@@ -26,30 +26,30 @@ Public Class frmCatalogo
         ' options send it under their own field name.
         Select Case cbCerca.SelectedIndex
             Case 0
-                FieldName = "CodiceProduttore"
-                FieldName1 = "chiave"
+                FieldCodice = "CodiceProduttore"
+                FieldCerca = "chiave"
                 RicercaAvanzata = False
             Case 1
-                FieldName = "CodiceInterno"
-                FieldName1 = "Codice"
+                FieldCodice = "CodiceInterno"
+                FieldCerca = "Codice"
                 RicercaAvanzata = True
             Case 2
-                FieldName = "CodiceFornitore"
-                FieldName1 = "CodiceFornitore"
+                FieldCodice = "CodiceFornitore"
+                FieldCerca = "CodiceFornitore"
                 RicercaAvanzata = True
             Case 3
-                FieldName = "CodiceProduttore"
-                FieldName1 = "CodiceProduttore"
+                FieldCodice = "CodiceProduttore"
+                FieldCerca = "CodiceProduttore"
                 RicercaAvanzata = True
             Case 4
-                FieldName = "CodiceBarre"
-                FieldName1 = "CodiceBarre"
+                FieldCodice = "CodiceBarre"
+                FieldCerca = "CodiceBarre"
                 RicercaAvanzata = True
             ' SelectedIndex is -1 when nothing is picked, so this falls back to the manufacturer
             ' code.
             Case Else
-                FieldName = "CodiceProduttore"
-                FieldName1 = "CodiceProduttore"
+                FieldCodice = "CodiceProduttore"
+                FieldCerca = "CodiceProduttore"
                 RicercaAvanzata = True
         End Select
         Select Case cbVisualizza.SelectedIndex
@@ -58,26 +58,26 @@ Public Class frmCatalogo
             Case 1
                 VisualizzaFoto = False
         End Select
-        Directory = SitoWeb + "p_catalogo.asp?"
-        Directory = Directory & "campocodice=" & FieldName
+        strUrl = SitoWeb + "p_catalogo.asp?"
+        strUrl = strUrl & "campocodice=" & FieldCodice
         ' False is sent as an empty value, e.g. "&visfoto=" for no photos.
-        Directory = Directory & "&visfoto=" & IIf(VisualizzaFoto = True, "True", "")
-        Directory = Directory & "&IdCliente=" & Globale.IdCliente
-        Directory = Directory & "&IdAgente=" & Globale.IdAgente
-        Directory = Directory & "&ConUserName=" & Uri.EscapeDataString(Globale.User)
-        Directory = Directory & "&gruppo=" & Gruppo
-        Directory = Directory & "&RicercaAvanzata=" & IIf(RicercaAvanzata = True, "True", "")
+        strUrl = strUrl & "&visfoto=" & IIf(VisualizzaFoto = True, "True", "")
+        strUrl = strUrl & "&IdCliente=" & Globale.IdCliente
+        strUrl = strUrl & "&IdAgente=" & Globale.IdAgente
+        strUrl = strUrl & "&ConUserName=" & Uri.EscapeDataString(Globale.User)
+        strUrl = strUrl & "&gruppo=" & Gruppo
+        strUrl = strUrl & "&RicercaAvanzata=" & IIf(RicercaAvanzata = True, "True", "")
         ' Example: Codice interno with text "A1" ends in "&RicercaAvanzata=True&Codice=A1".
-        Directory = Directory & "&" & FieldName1 & "=" & Uri.EscapeDataString(txtCerca.Text)
+        strUrl = strUrl & "&" & FieldCerca & "=" & Uri.EscapeDataString(txtCerca.Text)
         If Globale.IdAgente = "0" Or Globale.IdAgente = "" Then
             FieldAzzeraAgenti = "&AzzeraAgenti=true"
         Else
             FieldAzzeraAgenti = ""
         End If
-        Directory = Directory & FieldAzzeraAgenti
+        strUrl = strUrl & FieldAzzeraAgenti
         ' New Uri throws unless the string is an absolute URI, so SitoWeb must begin with a
         ' scheme.
-        x = New Uri(Directory)
+        x = New Uri(strUrl)
 
 
         Web.Navigate(x)

@@ -7,19 +7,19 @@ Imports System.Windows.Forms
 Public Class frmMain
 
     Private Sub picCatalogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCatalogo.Click
-        Dim fCrea As New frmCatalogo()
+        Dim fCatalogo As New frmCatalogo()
         Cursor.Current = Cursors.WaitCursor
         ' Loading is True only while Show runs, which raises the form's Load event on first
         ' display.
-        fCrea.Loading = True
-        fCrea.Show()
-        fCrea.Loading = False
+        fCatalogo.Loading = True
+        fCatalogo.Show()
+        fCatalogo.Loading = False
         Cursor.Current = Cursors.Default
     End Sub
 
     Private Sub picCarrello_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCarrello.Click
         Dim fWeb As New frmWeb()
-        Dim Par2 As String
+        Dim FieldAzzeraAgenti As String
         Cursor.Current = Cursors.WaitCursor
         Do
             Try
@@ -27,14 +27,14 @@ Public Class frmMain
                 ' An empty agent id, or the administrator id "0", adds AzzeraAgenti=true to the
                 ' cart address.
                 If Globale.IdAgente = "0" Or Globale.IdAgente = "" Then
-                    Par2 = "&AzzeraAgenti=true"
+                    FieldAzzeraAgenti = "&AzzeraAgenti=true"
                 Else
-                    Par2 = ""
+                    FieldAzzeraAgenti = ""
                 End If
                 fWeb.SitoWeb = Globale.SitoWeb & "p_Carrello.asp?IdCliente=" & _
                                 Globale.IdCliente & "&IdAgente=" & _
                                 Globale.IdAgente & "&ConUserName=" & Uri.EscapeDataString(Globale.User) & _
-                                Par2
+                                FieldAzzeraAgenti
                 fWeb.Show()
             Catch ex As ObjectDisposedException
                 fWeb.Dispose()
@@ -143,17 +143,17 @@ Public Class frmMain
     End Sub
 
     Private Sub picOrdini_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picOrdini.Click
-        Dim page As New frmOrdini()
+        Dim fOrdini As New frmOrdini()
         Cursor.Current = Cursors.WaitCursor
-        page.Show()
+        fOrdini.Show()
         Cursor.Current = Cursors.Default
     End Sub
 
     Private Sub picUtente_Click(ByVal sender As Object, ByVal e As EventArgs) Handles picUtente.Click
-        Dim page As New frmRegistrati()
+        Dim registrati As New frmRegistrati()
         Cursor.Current = Cursors.WaitCursor
-        page.Nuovo = False
-        page.Show()
+        registrati.Nuovo = False
+        registrati.Show()
         Cursor.Current = Cursors.Default
     End Sub
 
@@ -169,9 +169,9 @@ Public Class frmMain
     End Sub
 
     Private Sub btnLicenza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLicenza.Click
-        Dim LIC As New frmLicenza()
+        Dim fLicenza As New frmLicenza()
         Cursor.Current = Cursors.WaitCursor
-        LIC.Show()
+        fLicenza.Show()
         Cursor.Current = Cursors.Default
     End Sub
 End Class

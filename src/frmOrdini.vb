@@ -3,21 +3,21 @@ Public Class frmOrdini
 
     Private Sub Aggiorna()
         If Loading = True Then Exit Sub
-        Dim sTxt As String
-        Dim sTmp As String
-        sTmp = Globale.SitoWeb & "p_ordini.asp?IdCliente=" & Globale.IdCliente & "&IdAgente=" & Globale.IdAgente & "&ConUserName=" & Uri.EscapeDataString(Globale.User)
-        sTmp &= "&DataDal=" & pkDataDal.Value
-        sTmp &= "&DataAl=" & pkDataAl.Value
+        Dim FieldAzzeraAgenti As String
+        Dim strUrl As String
+        strUrl = Globale.SitoWeb & "p_ordini.asp?IdCliente=" & Globale.IdCliente & "&IdAgente=" & Globale.IdAgente & "&ConUserName=" & Uri.EscapeDataString(Globale.User)
+        strUrl &= "&DataDal=" & pkDataDal.Value
+        strUrl &= "&DataAl=" & pkDataAl.Value
         ' Tag holds the chosen customer's id; while empty, OrdCliente is left out.
-        If CStr(txtCliente.Tag) <> "" Then sTmp = sTmp & "&OrdCliente=" & txtCliente.Tag
+        If CStr(txtCliente.Tag) <> "" Then strUrl = strUrl & "&OrdCliente=" & txtCliente.Tag
         ' Agent id "0" or empty adds AzzeraAgenti=true.
         If Globale.IdAgente = "0" Or Globale.IdAgente = "" Then
-            sTxt = "&AzzeraAgenti=true"
+            FieldAzzeraAgenti = "&AzzeraAgenti=true"
         Else
-            sTxt = ""
+            FieldAzzeraAgenti = ""
         End If
-        sTmp &= sTxt
-        Web.Navigate(New Uri(sTmp))
+        strUrl &= FieldAzzeraAgenti
+        Web.Navigate(New Uri(strUrl))
     End Sub
 
     Private Sub btnCliente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCliente.Click

@@ -124,11 +124,11 @@ Module Globale
     End Function
 
     Public Sub Servizio_Login()
-        Dim strSito, URL As String
+        Dim URL As String
 
         Cursor.Current = Cursors.WaitCursor
         URL = SitoWeb + "p_login.asp?IdCliente=" + IdCliente
-        strSito = GetUrl2(URL)
+        GetUrl2(URL)
         Cursor.Current = Cursors.Default
     End Sub
 
@@ -192,18 +192,16 @@ Module Globale
     End Function
 
     Public Function GetServizio_Versione() As String
-        Dim strSito, URL As String
+        Dim URL As String
         Cursor.Current = Cursors.WaitCursor
-        strSito = Mid(Sito_http, 8)
         URL = "http://www.valtedex.it/servizio/palm_getVersioneAgg.asp?pcpass=" + pcpass
         GetServizio_Versione = GetUrl2(URL)
         Cursor.Current = Cursors.Default
     End Function
 
     Public Function GetServizio_DataAggExe() As String
-        Dim strSito, URL As String
+        Dim URL As String
         Cursor.Current = Cursors.WaitCursor
-        strSito = Mid(Sito_http, 8)
         URL = "http://www.valtedex.it/servizio/palm_getDataAgg.asp?pcpass=" + pcpass
         GetServizio_DataAggExe = GetUrl2(URL)
         Cursor.Current = Cursors.Default
@@ -325,7 +323,7 @@ Module Globale
         Buf = Split(VersioneFromWeb, vbCr)
         If UBound(Buf) < 1 Then Return False
         Dim VersioneWEB As Integer
-        VersioneWEB = Buf(0).ToString
+        VersioneWEB = Buf(0)
         LinkExe = Buf(1)
 
         If VersioneWEB > NewVersione Then

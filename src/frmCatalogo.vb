@@ -15,7 +15,6 @@ Public Class frmCatalogo
             Exit Sub
         End If
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Dim x As Uri
         Dim strUrl As String
         Dim FieldCodice As String
         Dim FieldCerca As String
@@ -77,10 +76,7 @@ Public Class frmCatalogo
         strUrl = strUrl & FieldAzzeraAgenti
         ' New Uri throws unless the string is an absolute URI, so SitoWeb must begin with a
         ' scheme.
-        x = New Uri(strUrl)
-
-
-        Web.Navigate(x)
+        Web.Navigate(New Uri(strUrl))
 
         System.Windows.Forms.Cursor.Current = Cursors.Default
     End Sub

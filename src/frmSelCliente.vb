@@ -57,7 +57,6 @@ Partial Public Class frmSelCliente
             Exit Sub
         End If
 
-        Dim f As New frmSelCliente
         ' Collection is 1-based, so list index 0 maps to Coll(1).
         IdSelezione = Coll(lstClienti.SelectedIndex + 1)
         strSelezione = lstClienti.Text

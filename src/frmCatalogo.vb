@@ -121,8 +121,7 @@ Public Class frmCatalogo
     End Sub
 
     Private Sub txtCerca_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCerca.KeyPress
-        ' Character code 13 is Enter.
-        If Asc(e.KeyChar) = 13 Then
+        If e.KeyChar = vbCr Then
             Aggiorna()
         End If
     End Sub

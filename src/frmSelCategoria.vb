@@ -29,7 +29,7 @@ Partial Public Class frmSelCategoria
         Dim strresp As String = GetUrl2(strUrl)
 
         lstGruppi.Items.Clear()
-        Linee = Split(strresp, Chr("13"))
+        Linee = Split(strresp, vbCr)
         ' The first line is the category path, not a row, so parsing starts at index 1.
         lblPercorso.Text = "Categoria: " & Linee(0)
         For i = 1 To UBound(Linee)

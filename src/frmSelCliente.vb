@@ -34,7 +34,7 @@ Partial Public Class frmSelCliente
 
         lstClienti.Items.Clear()
         Coll.Clear()
-        Linee = Split(strresp, Chr("13"))
+        Linee = Split(strresp, vbCr)
         For i = 0 To UBound(Linee)
             Campi = Split(Linee(i), "|||")
             ' Only code|||name lines are kept; blank or malformed lines, such as a trailing empty

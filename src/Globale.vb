@@ -81,8 +81,8 @@ Module Globale
         Dim resp As HttpWebResponse
         Try
             resp = postReq.GetResponse()
-        Catch exc3 As WebException
-            Return "err:" & exc3.Message
+        Catch ex As WebException
+            Return "err:" & ex.Message
         End Try
         respStreamReader = New System.IO.StreamReader(resp.GetResponseStream())
 
@@ -343,11 +343,11 @@ Module Globale
             Dim myStream As System.IO.Stream = myHttpWebResponse.GetResponseStream()
 
             Dim myData(CInt(myHttpWebResponse.ContentLength) - 1) As Byte
-            Dim response As Integer = 0
-            Do While response < myData.Length
-                Dim letti As Integer = myStream.Read(myData, response, myData.Length - response)
+            Dim Scaricati As Integer = 0
+            Do While Scaricati < myData.Length
+                Dim letti As Integer = myStream.Read(myData, Scaricati, myData.Length - Scaricati)
                 If letti <= 0 Then Exit Do
-                response += letti
+                Scaricati += letti
             Loop
 
             If System.IO.File.Exists(FileDest) Then
